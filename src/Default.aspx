@@ -19,17 +19,17 @@
         <asp:Label ID="Label1" runat="server" Text="Solução:" Visible="false" />
         <asp:Label ID="Label2" runat="server" Visible="false" />
     </p>
-    <asp:ListView ID="ListView1" runat="server">
+    <asp:ListView ID="ListView1" runat="server" DataSourceID="AccessDataSource1">
         <LayoutTemplate>COMPUTADOR<ul><li id="itemPlaceholder" runat="server" /></ul></LayoutTemplate>
         <ItemTemplate><li><%# Eval("defeito") %></li></ItemTemplate>
     </asp:ListView>
-    <asp:ListView ID="ListView3" runat="server">
+    <asp:ListView ID="ListView3" runat="server" DataSourceID="AccessDataSource3">
         <LayoutTemplate>RADIO<ul><li id="itemPlaceholder" runat="server" /></ul></LayoutTemplate>
         <ItemTemplate><li><%# Eval("defeito") %></li></ItemTemplate>
     </asp:ListView>
     <asp:AccessDataSource ID="AccessDataSource3" runat="server" DataFile="~/consertando.mdb" SelectCommand="SELECT defeito FROM RADIO" />
     <asp:AccessDataSource ID="AccessDataSource1" runat="server" DataFile="~/consertando.mdb" SelectCommand="SELECT defeito FROM COMPUTADOR" />
-    <asp:ListView ID="ListView2" runat="server">
+    <asp:ListView ID="ListView2" runat="server" DataSourceID="AccessDataSource2">
         <LayoutTemplate>TV<ul><li id="itemPlaceholder" runat="server" /></ul></LayoutTemplate>
         <ItemTemplate><li><%# Eval("defeito") %></li></ItemTemplate>
     </asp:ListView>
