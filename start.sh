@@ -4,6 +4,7 @@
 set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 port=${1:-8080}
+fcgi=$((port + 1000))
 dotnet build "$here/src/Consertando.vbproj" -nologo -v quiet
 run=$(mktemp -d)
 trap 'kill $(jobs -p) 2>/dev/null; wait; rm -rf "$run"' EXIT
@@ -27,12 +28,12 @@ http {
             include /etc/nginx/fastcgi_params;
             fastcgi_param PATH_INFO "";
             fastcgi_param SCRIPT_FILENAME \$document_root\$fastcgi_script_name;
-            fastcgi_pass 127.0.0.1:$((port + 1000));
+            fastcgi_pass 127.0.0.1:$fcgi;
         }
     }
 }
 CONF
-PATH="$here/stubs:$PATH" fastcgi-mono-server4 /applications=/:"$here/src/" /socket=tcp:127.0.0.1:$((port + 1000)) &
+PATH="$here/stubs:$PATH" fastcgi-mono-server4 /applications=/:"$here/src/" /socket=tcp:127.0.0.1:$fcgi &
 nginx -c "$run/nginx.conf" &
 echo "Consertando: http://127.0.0.1:$port/"
 wait -n
