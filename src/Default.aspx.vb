@@ -70,12 +70,12 @@ Public Class _Default
                 Conexao.Open()
                 Dim conjuntodedados As New DataSet
                 adaptador.Fill(conjuntodedados, "COMPUTADOR")
+                Conexao.Close()
                 ' Only the first matching row is shown. When nothing matches, Rows(0) throws, and
                 ' the Catch below clears the fault box and asks the visitor to describe the fault
                 ' again.
                 Label2.Text = conjuntodedados.Tables(0).Rows(posicao).Item("solucao").ToString
-                Conexao.Close()
-            Catch
+            Catch ex As IndexOutOfRangeException
                 TextBox1.Text = ""
                 Label2.Text = "Informe corretamente o defeito."
             End Try
@@ -93,9 +93,9 @@ Public Class _Default
                 Conexao.Open()
                 Dim conjuntodedados As New DataSet
                 adaptador.Fill(conjuntodedados, "TV")
-                Label2.Text = conjuntodedados.Tables(0).Rows(posicao).Item("solucao").ToString
                 Conexao.Close()
-            Catch
+                Label2.Text = conjuntodedados.Tables(0).Rows(posicao).Item("solucao").ToString
+            Catch ex As IndexOutOfRangeException
                 TextBox1.Text = ""
                 Label2.Text = "Informe corretamente o defeito"
             End Try
@@ -113,9 +113,9 @@ Public Class _Default
                 Conexao.Open()
                 Dim conjuntodedados As New DataSet
                 adaptador.Fill(conjuntodedados, "RADIO")
-                Label2.Text = conjuntodedados.Tables(0).Rows(posicao).Item("solucao").ToString
                 Conexao.Close()
-            Catch
+                Label2.Text = conjuntodedados.Tables(0).Rows(posicao).Item("solucao").ToString
+            Catch ex As IndexOutOfRangeException
                 TextBox1.Text = ""
                 Label2.Text = "Informe corretamente o defeito"
             End Try
